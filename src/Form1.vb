@@ -1,0 +1,644 @@
+Imports System.IO
+''' <summary>
+''' Game form. u1 is 0 until a level starts, 1 for level one and 2 for level two. The handlers use
+''' it to pick between live highlighting and the check button.
+''' </summary>
+Public Class Form1
+    Dim o(80) As Button
+    Dim o2(8) As Button
+    ''' <summary>
+    ''' Cell i of the 9x9 board sits at row i \ 9, column i Mod 9. For example, cell 40 is row 4,
+    ''' column 4.
+    ''' </summary>
+    Dim b(80) As Button
+    Dim i As Byte
+    Dim j As Byte
+    Dim k As Byte
+    Dim n As Byte
+    Dim l As Byte
+    Dim y As Byte
+    Dim g As Byte
+    Dim r As Byte
+    Dim t As Byte
+    Dim k5 As Byte
+    Dim m As Byte
+    Dim p As Byte
+    Dim p1 As Byte
+    Dim k1 As Byte
+    Dim n1 As Byte
+    Dim i1 As Byte
+    Dim k2 As Byte
+    Dim k3 As Byte
+    Dim k4 As Byte
+    Dim a1(80) As Byte
+
+
+    Dim a2(2) As Byte
+    Dim a3(2) As Byte
+    Dim f As Byte
+    Dim f1 As Byte
+    Dim u1 As Byte
+    ''' <summary>
+    ''' Set to 1 for cells whose box has the white base tint. It is filled only in level one, so the
+    ''' click handlers can repaint the box pattern before marking duplicates again.
+    ''' </summary>
+    Dim a4(80) As Byte
+
+    Dim a(80) As String
+    ''' <summary>
+    ''' Picks one of the level-one puzzle files, in the range 1 to 4.
+    ''' </summary>
+    Dim sudoku As Byte
+    Dim sr As StreamReader
+    Dim z As Byte
+    ''' <summary>
+    ''' MouseDown on a board cell. p keeps the index of that cell because the number pad handler
+    ''' writes into b(p) later, so p must be set here before any pad click.
+    ''' </summary>
+    Sub pan_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        p = Array.IndexOf(b, sender)
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            Button1.Visible = False
+            ' Only editable cells can be cleared this way, because clue cells are disabled and
+            ' disabled buttons get no mouse events.
+            b(p).Text = ""
+            If u1 = 1 Then
+                ' The base tint must be restored first. Otherwise red marks from a duplicate that
+                ' has since been removed would stay on the board.
+                For i = 0 To 80 Step 1
+                    If a4(i) = 1 Then
+                        b(i).BackColor = Color.FromArgb(100, 255, 255, 255)
+                    Else
+                        b(i).BackColor = Color.FromArgb(100, 255, 220, 120)
+                    End If
+                Next
+                j = 0
+                r = 0
+                k2 = 0
+                k4 = 0
+                n = p \ 27
+                y = (p Mod 9) \ 3
+                j = 0
+                k3 = 0
+                For j = 0 To 8 Step 1
+                    a(j) = ""
+                Next
+                ' In one pass, n is the row for the row test (i + 9 * n) and the column for the
+                ' column test (i * 9 + n). Because k follows i, j runs from 1 to 8 - i, so each of
+                ' the 36 pairs in a line is compared exactly once.
+                For n = 0 To 8 Step 1
+                    k = 0
+                    For i = 0 To 7 Step 1
+                        For j = 1 To 8 - k Step 1
+                            If (b(i + 9 * n).Text = b(i + 9 * n + j).Text And b(i + 9 * n).Text <> "") Then
+                                b(i + 9 * n).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                b(i + 9 * n + j).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                a2(1) = i + 9 * n + j
+                                a2(2) = i + 9 * n
+
+                                k4 = 1
+                                k5 = 1
+                            End If
+                            If (b(i * 9 + n).Text = b((i + j) * 9 + n).Text And b(i * 9 + n).Text <> "") Then
+                                b(i * 9 + n).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                b((i + j) * 9 + n).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                a3(1) = i * 9 + n
+                                a3(2) = (i + j) * 9 + n
+                                k4 = 1
+                                k3 = 1
+                            End If
+                        Next
+                        k = k + 1
+                    Next
+
+                Next
+                j = 0
+                r = 0
+
+                ' Walks the boxes. y is the box's first column (0, 3 or 6) and n is the box row.
+                ' For example, n = 1, y = 3, i = 2, l = 1 gives cell 49, which is row 5, column 4.
+                For y = 0 To 6 Step 3
+                    For n = 0 To 2 Step 1
+                        j = 0
+                        For i = 0 To 2 Step 1
+                            For l = 0 To 2 Step 1
+
+                                a(j) = b(27 * n + 9 * i + l + y).Text
+                                a1(j) = 27 * n + 9 * i + l + y
+                                j = j + 1
+                            Next
+                        Next
+                        r = 0
+                        For t = 0 To 7 Step 1
+                            For g = 1 To 8 - r Step 1
+                                If (a(t) = a(t + g) And a(t) <> "") Then
+                                    ' Both members of a repeated pair are replaced by the marker,
+                                    ' and the marked slots are then painted red. Empty slots never
+                                    ' match because of the empty-text test.
+                                    a(t) = "e"
+                                    a(t + g) = "e"
+                                End If
+                            Next
+                            r = r + 1
+                        Next
+                        For k3 = 0 To 8 Step 1
+
+                            If (a(k3) = "e") Then
+                                b(a1(k3)).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                k2 = 1
+                            End If
+                        Next
+                    Next
+                Next
+                f = 0
+                f1 = 0
+                For i = 0 To 80 Step 1
+                    If b(i).Text <> "" Then
+                        f = f + 1
+                    End If
+                    If b(i).ForeColor <> Color.FromArgb(255, 193, 28, 28) Then
+                        f1 = f1 + 1
+                    End If
+
+                Next
+
+
+            End If
+
+
+        Else
+            Panel1.Visible = True
+            ' The pad opens 20 px right of and below the clicked cell's top-left corner.
+            Panel1.Location = New Point(b(p).Location.X + 20, b(p).Location.Y + 20)
+
+        End If
+    End Sub
+    ''' <summary>
+    ''' MouseDown on a number pad button. A right click only closes the pad. A left click writes the
+    ''' digit into the cell last clicked on the board.
+    ''' </summary>
+    Sub pan2_mouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            Panel1.Visible = False
+        Else
+            p1 = Array.IndexOf(o2, sender)
+            ' The pad text comes from Str, which puts a leading space before positive numbers.
+            ' Clue text also comes from Str, so all digit comparisons work only while both keep
+            ' that same form.
+            b(p).Text = o2(p1).Text
+            Panel1.Visible = False
+
+
+            If u1 = 1 Then
+                For i = 0 To 80 Step 1
+                    If a4(i) = 1 Then
+                        b(i).BackColor = Color.FromArgb(100, 255, 255, 255)
+                    Else
+                        b(i).BackColor = Color.FromArgb(100, 255, 220, 120)
+                    End If
+                Next
+                j = 0
+                r = 0
+                k2 = 0
+                k4 = 0
+                n = p \ 27
+                y = (p Mod 9) \ 3
+                j = 0
+                k3 = 0
+                For j = 0 To 8 Step 1
+                    a(j) = ""
+                Next
+                For n = 0 To 8 Step 1
+                    k = 0
+                    For i = 0 To 7 Step 1
+                        For j = 1 To 8 - k Step 1
+                            If (b(i + 9 * n).Text = b(i + 9 * n + j).Text And b(i + 9 * n).Text <> "") Then
+                                b(i + 9 * n).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                b(i + 9 * n + j).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                a2(1) = i + 9 * n + j
+                                a2(2) = i + 9 * n
+
+                                k4 = 1
+                                k5 = 1
+                            End If
+                            If (b(i * 9 + n).Text = b((i + j) * 9 + n).Text And b(i * 9 + n).Text <> "") Then
+                                b(i * 9 + n).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                b((i + j) * 9 + n).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                a3(1) = i * 9 + n
+                                a3(2) = (i + j) * 9 + n
+                                k4 = 1
+                                k3 = 1
+                            End If
+                        Next
+                        k = k + 1
+                    Next
+
+                Next
+                j = 0
+                r = 0
+
+                For y = 0 To 6 Step 3
+                    For n = 0 To 2 Step 1
+                        j = 0
+                        For i = 0 To 2 Step 1
+                            For l = 0 To 2 Step 1
+
+                                a(j) = b(27 * n + 9 * i + l + y).Text
+                                a1(j) = 27 * n + 9 * i + l + y
+                                j = j + 1
+                            Next
+                        Next
+                        r = 0
+                        For t = 0 To 7 Step 1
+                            For g = 1 To 8 - r Step 1
+                                If (a(t) = a(t + g) And a(t) <> "") Then
+                                    a(t) = "e"
+                                    a(t + g) = "e"
+                                End If
+                            Next
+                            r = r + 1
+                        Next
+                        For k3 = 0 To 8 Step 1
+
+                            If (a(k3) = "e") Then
+                                b(a1(k3)).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                k2 = 1
+                            End If
+                        Next
+                    Next
+                Next
+                f = 0
+                f1 = 0
+                For i = 0 To 80 Step 1
+                    If b(i).Text <> "" Then
+                        f = f + 1
+                    End If
+                    If b(i).BackColor <> Color.FromArgb(255, 193, 28, 28) Then
+                        f1 = f1 + 1
+                    End If
+
+                Next
+                ' A win needs all 81 cells filled and none of them red. The counters are Byte, and
+                ' 81 fits.
+                If (f1 = 81 And f = 81) Then
+                    MsgBox("Вы выиграли!!!! Поздравляем!", 0, "Победа!")
+                    For i = 0 To 80 Step 1
+                        b(i).Text = ""
+                        b(i).Visible = False
+                    Next
+                    Me.Close()
+                    Form2.Show()
+                    Exit Sub
+                End If
+            End If
+            ' Level two has no live highlighting. The check button appears only once every cell
+            ' holds a digit.
+            If u1 = 2 Then
+                k3 = 0
+                For i = 0 To 80 Step 1
+                    If b(i).Text <> "" Then
+                        k3 = k3 + 1
+                    End If
+                Next
+                If k3 = 81 Then
+                    Button1.Visible = True
+                End If
+            End If
+        End If
+    End Sub
+    ''' <summary>
+    ''' Level one loads a fixed puzzle. The start menu is hidden so pole cannot run a second time
+    ''' and add a second set of buttons.
+    ''' </summary>
+    Private Sub Уровень1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Уровень1ToolStripMenuItem.Click
+        НачатьToolStripMenuItem.Visible = False
+        ТестToolStripMenuItem.Visible = True
+        PictureBox1.Visible = False
+        PictureBox2.Visible = False
+        Randomize()
+        ' Rnd returns a value in [0, 1), so this gives 1 to 4.
+        sudoku = Int(Rnd() * 4) + 1
+        Select Case sudoku
+            Case 1
+                sr = System.IO.File.OpenText("v2.txt")
+            Case 2
+                sr = System.IO.File.OpenText("v3.txt")
+            Case 3
+                sr = System.IO.File.OpenText("v4.txt")
+            Case 4
+                sr = System.IO.File.OpenText("v5.txt")
+        End Select
+
+        ' The buttons must exist before the file fills them.
+        pole()
+
+        For i = 0 To 80 Step 1
+            b(i).Text = ""
+            b(i).Enabled = True
+        Next
+        For i = 0 To 80 Step 1
+            ' Each of the 81 lines holds one cell in row order. A line read as 0 stays an empty
+            ' editable cell, and any other value becomes a disabled black clue.
+            z = sr.ReadLine
+            If z <> 0 Then
+
+                b(i).Text = Str(z)
+                b(i).ForeColor = Color.Black
+                b(i).Enabled = False
+            End If
+        Next
+        ' Paints the box pattern. It also blanks any digit that repeats within a box.
+        okraska()
+
+        ' Records the base tint now, before any red marking, so the click handlers can restore it
+        ' later.
+        For i = 0 To 80 Step 1
+            If b(i).BackColor = Color.FromArgb(100, 255, 255, 255) Then
+                a4(i) = 1
+            End If
+        Next
+        u1 = 1
+    End Sub
+    ''' <summary>
+    ''' Reads each 3x3 box into a(), blanks the later copies of a repeated digit, and writes the box
+    ''' back. It also sets the alternating base tint of each box.
+    ''' </summary>
+    Sub okraska()
+        r = 0
+        For y = 0 To 6 Step 3
+            For n = 0 To 2 Step 1
+                j = 0
+                For i = 0 To 2 Step 1
+                    For l = 0 To 2 Step 1
+                        a(j) = b(27 * n + 9 * i + l + y).Text
+                        ' These five boxes are the four corners and the centre, and they get the
+                        ' orange tint. The other four get the white tint.
+                        If (n = 0 And y = 0 Or n = 0 And y = 6 Or n = 1 And y = 3 Or n = 2 And y = 0 Or n = 2 And y = 6) Then
+                            b(27 * n + 9 * i + l + y).BackColor = Color.FromArgb(100, 255, 220, 120)
+                        Else
+
+                            b(27 * n + 9 * i + l + y).BackColor = Color.FromArgb(100, 255, 255, 255)
+                        End If
+
+                        For t = 0 To 7 Step 1
+                            For g = 1 To 8 - r Step 1
+                                If (a(t) = a(t + g) And a(t) <> "") Then
+                                    a(t + g) = ""
+                                End If
+
+                            Next
+                            r = r + 1
+                        Next
+                        r = 0
+                        t = 0
+                        r = 0
+                        b(27 * n + 9 * i + l + y).Text = a(j)
+                        j = j + 1
+                    Next
+                Next
+            Next
+        Next
+    End Sub
+    ''' <summary>
+    ''' Creates the 81 board cells and the 9 pad buttons and wires their MouseDown handlers. Every
+    ''' call adds new controls, so it runs once per form.
+    ''' </summary>
+    Sub pole()
+        For i = 0 To 80 Step 1
+
+            b(i) = New Button
+
+            b(i).Size = New Size(40, 40)
+            b(i).Font = New System.Drawing.Font("Tahoma", 14.0!, System.Drawing.FontStyle.Bold)
+            Me.Controls.Add(b(i))
+            b(i).BringToFront()
+            b(i).FlatStyle = FlatStyle.Flat
+
+            ' The board starts at (140, 100) and uses a 40 px pitch, the same as the button size.
+            b(i).Location = New System.Drawing.Point((140 + 40 * (i Mod 9)), (100 + 40 * (i \ 9)))
+            AddHandler b(i).MouseDown, AddressOf pan_MouseClick
+        Next
+        For i = 0 To 8 Step 1
+            o2(i) = New Button
+            o2(i).Size = New Size(28, 28)
+            Panel1.Controls.Add(o2(i))
+            Panel1.BringToFront()
+            o2(i).BringToFront()
+            o2(i).Text = Str(i + 1)
+            o2(i).Font = New System.Drawing.Font(" microsof sans serif", 8.0!, System.Drawing.FontStyle.Bold)
+            o2(i).FlatStyle = FlatStyle.Flat
+            o2(i).ForeColor = Color.White
+
+            ' The pad is a 3x3 grid with a 28 px pitch inside the 88 px panel, giving offsets 1,
+            ' 29 and 57.
+            o2(i).Location = New System.Drawing.Point((1 + 28 * (i Mod 3)), (1 + 28 * (i \ 3)))
+            AddHandler o2(i).MouseDown, AddressOf pan2_mouseClick
+        Next
+    End Sub
+    ''' <summary>
+    ''' Level two builds a puzzle: it scatters random digits, removes repeats in rows, columns and
+    ''' boxes, and thins each box.
+    ''' </summary>
+    Private Sub Уровень2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Уровень2ToolStripMenuItem.Click
+        НачатьToolStripMenuItem.Visible = False
+        ТестToolStripMenuItem.Visible = True
+        PictureBox1.Visible = False
+        PictureBox2.Visible = False
+        pole()
+        Randomize()
+        For m = 0 To 80
+
+
+            ' 81 draws of a random cell and a random digit from 1 to 9. Later draws can overwrite
+            ' earlier ones.
+            b(Int(Rnd() * 80)).Text = Str(Int(Rnd() * 9 + 1))
+
+        Next
+        For n = 0 To 8 Step 1
+            k = 0
+
+            For i = 0 To 7 Step 1
+
+                For j = 1 To 8 - k Step 1
+
+                    If (b(i + 9 * n).Text = b(i + 9 * n + j).Text) Then
+                        b(i + 9 * n + j).Text = ""
+                    End If
+
+                    If (b(i * 9 + n).Text = b((i + j) * 9 + n).Text) Then
+                        b((i + j) * 9 + n).Text = ""
+                    End If
+                Next
+                k = k + 1
+            Next
+        Next
+        r = 0
+        For y = 0 To 6 Step 3
+            For n = 0 To 2 Step 1
+                j = 0
+                For i = 0 To 2 Step 1
+                    For l = 0 To 2 Step 1
+                        a(j) = b(27 * n + 9 * i + l + y).Text
+                        If (n = 0 And y = 0 Or n = 0 And y = 6 Or n = 1 And y = 3 Or n = 2 And y = 0 Or n = 2 And y = 6) Then
+                            b(27 * n + 9 * i + l + y).BackColor = Color.FromArgb(100, 255, 220, 120)
+                        Else
+                            b(27 * n + 9 * i + l + y).BackColor = Color.FromArgb(100, 255, 255, 255)
+                        End If
+
+                        For t = 0 To 7 Step 1
+                            For g = 1 To 8 - r Step 1
+                                If (a(t) = a(t + g) And a(t) <> "") Then
+                                    a(t + g) = ""
+                                End If
+
+                            Next
+                            r = r + 1
+                        Next
+                        r = 0
+                        k5 = 0
+                        t = 0
+                        r = 0
+                        b(27 * n + 9 * i + l + y).Text = a(j)
+                        j = j + 1
+                    Next
+                Next
+                r = 0
+                For t = 0 To 8 Step 1
+                    If (a(t) <> "") Then
+                        k5 = k5 + 1
+                    End If
+                Next
+                t = 0
+                ' Keeps at most three clues per box. Clues are cleared from the front, so the last
+                ' three remaining in reading order survive.
+                If (k5 > 3) Then
+                    Do While k5 > 3
+                        If (a(t) <> "") Then
+                            a(t) = ""
+                            k5 = k5 - 1
+                        End If
+                        t = t + 1
+                    Loop
+                End If
+                k5 = 0
+                t = 0
+                r = 0
+
+                For i = 0 To 2 Step 1
+                    For l = 0 To 2 Step 1
+                        b(27 * n + 9 * i + l + y).Text = a(k5)
+                        k5 = k5 + 1
+                    Next
+                Next
+                k5 = 0
+            Next
+        Next
+        ' Whatever survives becomes a fixed clue.
+        For i = 0 To 80 Step 1
+            If b(i).Text <> "" Then
+                b(i).Enabled = False
+
+                b(i).ForeColor = Color.Black
+
+            End If
+        Next
+
+        u1 = 2
+    End Sub
+    ''' <summary>
+    ''' Level two check. k4 counts every equal pair in rows, columns and boxes. Empty cells would
+    ''' count in rows and columns, but this button is shown only when the board is full.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        k4 = 0
+        For n = 0 To 8 Step 1
+            k = 0
+            For i = 0 To 7 Step 1
+                For j = 1 To 8 - k Step 1
+                    If (b(i + 9 * n).Text = b(i + 9 * n + j).Text) Then
+                        k4 = k4 + 1
+                    End If
+                    If (b(i * 9 + n).Text = b((i + j) * 9 + n).Text) Then
+                        k4 = k4 + 1
+                    End If
+                Next
+                k = k + 1
+            Next
+        Next
+        r = 0
+        For y = 0 To 6 Step 3
+            For n = 0 To 2 Step 1
+                j = 0
+                For i = 0 To 2 Step 1
+                    For l = 0 To 2 Step 1
+                        a(j) = b(27 * n + 9 * i + l + y).Text
+                        j = j + 1
+                    Next
+                Next
+                For t = 0 To 7 Step 1
+                    For g = 1 To 8 - r Step 1
+                        If (a(t) = a(t + g) And a(t) <> "") Then
+                            k4 = k4 + 1
+                        End If
+
+                    Next
+                    r = r + 1
+                Next
+                r = 0
+
+            Next
+        Next
+
+
+        ' No repeated pair anywhere means the board is a valid solution.
+        If k4 = 0 Then
+            MsgBox("Ура Вы выиграли!!! Поздравляем!!!", 0, "Победа!")
+            For i = 0 To 80 Step 1
+                b(i).Visible = False
+            Next
+            Me.Close()
+            Form2.Show()
+        Else
+            MsgBox("К сожалению вы допустили ошибку! Количество совпадений: " + Str(k4), 0, "Судоку")
+        End If
+    End Sub
+    ''' <summary>
+    ''' Refills the board from a fixed file. It relies on pole having run, which holds because this
+    ''' item only becomes visible after a level starts.
+    ''' </summary>
+    Private Sub ТестToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ТестToolStripMenuItem.Click
+        sr = System.IO.File.OpenText("v1.txt")
+        For i = 0 To 80 Step 1
+            b(i).Text = ""
+            b(i).Enabled = True
+        Next
+        For i = 0 To 80 Step 1
+            z = sr.ReadLine
+            If z <> 0 Then
+                b(i).Text = Str(z)
+                b(i).Enabled = False
+            End If
+        Next
+    End Sub
+    Private Sub ПравилаИгрыToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ПравилаИгрыToolStripMenuItem.Click
+        MsgBox("Перед вами 81-а ячейка. На начало игры некоторые ячейки уже заполненны и их нельзя изменять. Ваша задача - заполнить все ячейки цифрами от 1 до 9 так, чтобы в каждой строке, столбце и маленьком квадрате цифры не повторялись. Удачи!!!", 64, "Правила игры")
+    End Sub
+    Private Sub Form1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Click
+        Panel1.Visible = False
+
+    End Sub
+    Private Sub Form1_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Form2.Show()
+
+    End Sub
+
+    Private Sub ДополнительноToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ДополнительноToolStripMenuItem.Click
+        MsgBox("Родиной шахмат считается Индия, родиной футбола – Англия. У игры судоку (sudoku), быстро распространившейся по всему миру, родины как таковой нет.Прообразом судоку можно считать головоломку 'Магический квадрат', которая появилась Китае 2000 лет назад. Игра представляет собой квадрат размером 3х3 клетки. В каждую клетку помещается одно число от 1 до 9 причем так, чтобы сумма чисел в любом столбце, строке и по диагонали равнялась 15.История судоку как игры восходит к имени знаменитого швейцарского математика, механика и физика Леонарда Эйлера (1707 – 1783). В бумагах его архива, датированных 17 октября 1776 года, содержатся записи о том, как образовать магический квадрат с определенным числом ячеек, особенно 9, 16, 25 и 36. В другом документе, озаглавленном «Научное исследование новых разновидностей магического квадрата» Эйлер помещал в клетки латинские буквы (Латинский квадрат), позже он заполнил клетки греческими буквами и называл квадрат греко-латинским. Исследуя различные варианты магического квадрата, Эйлер обратил внимание на проблему комбинации символов таким образом, чтобы не один из них не повторялся ни в одной строке и ни в одном столбце.В современном виде головоломки судоку впервые были опубликованы в 1979 году в журнале Word Games magazine. Автором головоломки был Гарвард Гарис. Он использовал принцип латинского квадрата Эйлера, применил его в матрице размерностью 9х9 и добавил дополнительные ограничения, цифры не должны повторяться и во внутренних квадратах 3х3.Таким, образом, идея судоку пришла не из Японии, как думают многие, однако название игры действительно японское. В Японии эта головоломка была опубликована компанией Nicoly Inc., крупным издателем сборников различных головоломок, в газете Monthly Nicolist в апреле 1984 года под заголовком «Число может использоваться только один раз». Название головоломке дал руководитель Nicoli - Кaji Maki. В названии Sudocu Su обозначает число, а doku – единственное. 12 ноября 2004 года газета The Times впервые на своих страницах опубликовала головоломку судоку. Эта публикация стала сенсацией, головоломка быстро распространилась по всей Британии, Австралии, Новой Зеландии; приобрела популярность и в США.", 64, "Головоломка")
+
+    End Sub
+
+    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
+        Panel1.Visible = False
+    End Sub
+
+End Class
