@@ -451,7 +451,7 @@ Public Class Form1
 
             ' 81 draws of a random cell and a random digit from 1 to 9. Later draws can overwrite
             ' earlier ones.
-            b(Int(Rnd() * 80)).Text = Str(Int(Rnd() * 9 + 1))
+            b(Int(Rnd() * 81)).Text = Str(Int(Rnd() * 9 + 1))
 
         Next
         For n = 0 To 8 Step 1
