@@ -131,7 +131,7 @@ Public Class Form1
                         r = 0
                         For t = 0 To 7 Step 1
                             For g = 1 To 8 - r Step 1
-                                If (a(t) = a(t + g) And a(t) <> "") Then
+                                If (b(a1(t)).Text = b(a1(t + g)).Text And a(t) <> "") Then
                                     ' Both members of a repeated pair are replaced by the marker,
                                     ' and the marked slots are then painted red. Empty slots never
                                     ' match because of the empty-text test.
@@ -251,7 +251,7 @@ Public Class Form1
                         r = 0
                         For t = 0 To 7 Step 1
                             For g = 1 To 8 - r Step 1
-                                If (a(t) = a(t + g) And a(t) <> "") Then
+                                If (b(a1(t)).Text = b(a1(t + g)).Text And a(t) <> "") Then
                                     a(t) = "e"
                                     a(t + g) = "e"
                                 End If
@@ -347,6 +347,7 @@ Public Class Form1
                 b(i).Enabled = False
             End If
         Next
+        sr.Close()
         ' Paints the box pattern. It also blanks any digit that repeats within a box.
         okraska()
 
@@ -619,6 +620,7 @@ Public Class Form1
                 b(i).Enabled = False
             End If
         Next
+        sr.Close()
     End Sub
     Private Sub ПравилаИгрыToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ПравилаИгрыToolStripMenuItem.Click
         MsgBox("Перед вами 81-а ячейка. На начало игры некоторые ячейки уже заполненны и их нельзя изменять. Ваша задача - заполнить все ячейки цифрами от 1 до 9 так, чтобы в каждой строке, столбце и маленьком квадрате цифры не повторялись. Удачи!!!", 64, "Правила игры")
