@@ -4,7 +4,6 @@ Imports System.IO
 ''' it to pick between live highlighting and the check button.
 ''' </summary>
 Public Class Form1
-    Dim o(80) As Button
     Dim o2(8) As Button
     ''' <summary>
     ''' Cell i of the 9x9 board sits at row i \ 9, column i Mod 9. For example, cell 40 is row 4,
@@ -24,9 +23,6 @@ Public Class Form1
     Dim m As Byte
     Dim p As Byte
     Dim p1 As Byte
-    Dim k1 As Byte
-    Dim n1 As Byte
-    Dim i1 As Byte
     Dim k2 As Byte
     Dim k3 As Byte
     Dim k4 As Byte
