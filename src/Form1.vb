@@ -603,7 +603,7 @@ Public Class Form1
     ''' Refills the board from a fixed file. It relies on pole having run, which holds because this
     ''' item only becomes visible after a level starts.
     ''' </summary>
-    Private Sub ТестToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ТестToolStripMenuItem.Click
+    Private Sub ТестToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ТестToolStripMenuItem.Click
         sr = System.IO.File.OpenText("v1.txt")
         For i = 0 To 80 Step 1
             b(i).Text = ""
