@@ -51,7 +51,7 @@ Public Class Form1
     ''' MouseDown on a board cell. p keeps the index of that cell because the number pad handler
     ''' writes into b(p) later, so p must be set here before any pad click.
     ''' </summary>
-    Sub pan_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Sub Cell_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         p = Array.IndexOf(b, sender)
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Button1.Visible = False
@@ -173,7 +173,7 @@ Public Class Form1
     ''' MouseDown on a number pad button. A right click only closes the pad. A left click writes the
     ''' digit into the cell last clicked on the board.
     ''' </summary>
-    Sub pan2_mouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Sub Pad_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Panel1.Visible = False
         Else
@@ -413,7 +413,7 @@ Public Class Form1
 
             ' The board starts at (140, 100) and uses a 40 px pitch, the same as the button size.
             b(i).Location = New System.Drawing.Point((140 + 40 * (i Mod 9)), (100 + 40 * (i \ 9)))
-            AddHandler b(i).MouseDown, AddressOf pan_MouseClick
+            AddHandler b(i).MouseDown, AddressOf Cell_MouseDown
         Next
         For i = 0 To 8 Step 1
             o2(i) = New Button
@@ -429,7 +429,7 @@ Public Class Form1
             ' The pad is a 3x3 grid with a 28 px pitch inside the 88 px panel, giving offsets 1,
             ' 29 and 57.
             o2(i).Location = New System.Drawing.Point((1 + 28 * (i Mod 3)), (1 + 28 * (i \ 3)))
-            AddHandler o2(i).MouseDown, AddressOf pan2_mouseClick
+            AddHandler o2(i).MouseDown, AddressOf Pad_MouseDown
         Next
     End Sub
     ''' <summary>
