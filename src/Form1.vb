@@ -1,15 +1,15 @@
 Imports System.IO
 ''' <summary>
-''' Game form. u1 is 0 until a level starts, 1 for level one and 2 for level two. The handlers use
-''' it to pick between live highlighting and the check button.
+''' Game form. level is 0 until a level starts, 1 for level one and 2 for level two. The handlers
+''' use it to pick between live highlighting and the check button.
 ''' </summary>
 Public Class Form1
-    Dim o2(8) As Button
+    Dim pad(8) As Button
     ''' <summary>
     ''' Cell i of the 9x9 board sits at row i \ 9, column i Mod 9. For example, cell 40 is row 4,
     ''' column 4.
     ''' </summary>
-    Dim b(80) As Button
+    Dim cell(80) As Button
     Dim i As Byte
     Dim j As Byte
     Dim k As Byte
@@ -21,63 +21,63 @@ Public Class Form1
     Dim t As Byte
     Dim k5 As Byte
     Dim m As Byte
-    Dim p As Byte
-    Dim p1 As Byte
+    Dim selected As Byte
+    Dim pressed As Byte
     Dim k2 As Byte
     Dim k3 As Byte
-    Dim k4 As Byte
-    Dim a1(80) As Byte
+    Dim repeats As Byte
+    Dim boxCell(80) As Byte
 
 
-    Dim a2(2) As Byte
-    Dim a3(2) As Byte
-    Dim f As Byte
-    Dim f1 As Byte
-    Dim u1 As Byte
+    Dim rowPair(2) As Byte
+    Dim columnPair(2) As Byte
+    Dim filled As Byte
+    Dim unmarked As Byte
+    Dim level As Byte
     ''' <summary>
     ''' Set to 1 for cells whose box has the white base tint. It is filled only in level one, so the
     ''' click handlers can repaint the box pattern before marking duplicates again.
     ''' </summary>
-    Dim a4(80) As Byte
+    Dim whiteTint(80) As Byte
 
-    Dim a(80) As String
+    Dim boxText(80) As String
     ''' <summary>
     ''' Picks one of the level-one puzzle files, in the range 1 to 4.
     ''' </summary>
     Dim sudoku As Byte
     Dim sr As StreamReader
-    Dim z As Byte
+    Dim digit As Byte
     ''' <summary>
-    ''' MouseDown on a board cell. p keeps the index of that cell because the number pad handler
-    ''' writes into b(p) later, so p must be set here before any pad click.
+    ''' MouseDown on a board cell. selected keeps the index of that cell because the number pad
+    ''' handler writes into cell(selected) later, so selected must be set here before any pad click.
     ''' </summary>
     Sub Cell_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        p = Array.IndexOf(b, sender)
+        selected = Array.IndexOf(cell, sender)
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Button1.Visible = False
             ' Only editable cells can be cleared this way, because clue cells are disabled and
             ' disabled buttons get no mouse events.
-            b(p).Text = ""
-            If u1 = 1 Then
+            cell(selected).Text = ""
+            If level = 1 Then
                 ' The base tint must be restored first. Otherwise red marks from a duplicate that
                 ' has since been removed would stay on the board.
                 For i = 0 To 80 Step 1
-                    If a4(i) = 1 Then
-                        b(i).BackColor = Color.FromArgb(100, 255, 255, 255)
+                    If whiteTint(i) = 1 Then
+                        cell(i).BackColor = Color.FromArgb(100, 255, 255, 255)
                     Else
-                        b(i).BackColor = Color.FromArgb(100, 255, 220, 120)
+                        cell(i).BackColor = Color.FromArgb(100, 255, 220, 120)
                     End If
                 Next
                 j = 0
                 r = 0
                 k2 = 0
-                k4 = 0
-                n = p \ 27
-                y = (p Mod 9) \ 3
+                repeats = 0
+                n = selected \ 27
+                y = (selected Mod 9) \ 3
                 j = 0
                 k3 = 0
                 For j = 0 To 8 Step 1
-                    a(j) = ""
+                    boxText(j) = ""
                 Next
                 ' In one pass, n is the row for the row test (i + 9 * n) and the column for the
                 ' column test (i * 9 + n). Because k follows i, j runs from 1 to 8 - i, so each of
@@ -86,21 +86,21 @@ Public Class Form1
                     k = 0
                     For i = 0 To 7 Step 1
                         For j = 1 To 8 - k Step 1
-                            If (b(i + 9 * n).Text = b(i + 9 * n + j).Text And b(i + 9 * n).Text <> "") Then
-                                b(i + 9 * n).BackColor = Color.FromArgb(255, 193, 28, 28)
-                                b(i + 9 * n + j).BackColor = Color.FromArgb(255, 193, 28, 28)
-                                a2(1) = i + 9 * n + j
-                                a2(2) = i + 9 * n
+                            If (cell(i + 9 * n).Text = cell(i + 9 * n + j).Text And cell(i + 9 * n).Text <> "") Then
+                                cell(i + 9 * n).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                cell(i + 9 * n + j).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                rowPair(1) = i + 9 * n + j
+                                rowPair(2) = i + 9 * n
 
-                                k4 = 1
+                                repeats = 1
                                 k5 = 1
                             End If
-                            If (b(i * 9 + n).Text = b((i + j) * 9 + n).Text And b(i * 9 + n).Text <> "") Then
-                                b(i * 9 + n).BackColor = Color.FromArgb(255, 193, 28, 28)
-                                b((i + j) * 9 + n).BackColor = Color.FromArgb(255, 193, 28, 28)
-                                a3(1) = i * 9 + n
-                                a3(2) = (i + j) * 9 + n
-                                k4 = 1
+                            If (cell(i * 9 + n).Text = cell((i + j) * 9 + n).Text And cell(i * 9 + n).Text <> "") Then
+                                cell(i * 9 + n).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                cell((i + j) * 9 + n).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                columnPair(1) = i * 9 + n
+                                columnPair(2) = (i + j) * 9 + n
+                                repeats = 1
                                 k3 = 1
                             End If
                         Next
@@ -119,41 +119,41 @@ Public Class Form1
                         For i = 0 To 2 Step 1
                             For l = 0 To 2 Step 1
 
-                                a(j) = b(27 * n + 9 * i + l + y).Text
-                                a1(j) = 27 * n + 9 * i + l + y
+                                boxText(j) = cell(27 * n + 9 * i + l + y).Text
+                                boxCell(j) = 27 * n + 9 * i + l + y
                                 j = j + 1
                             Next
                         Next
                         r = 0
                         For t = 0 To 7 Step 1
                             For g = 1 To 8 - r Step 1
-                                If (b(a1(t)).Text = b(a1(t + g)).Text And a(t) <> "") Then
+                                If (cell(boxCell(t)).Text = cell(boxCell(t + g)).Text And boxText(t) <> "") Then
                                     ' Both members of a repeated pair are replaced by the marker,
                                     ' and the marked slots are then painted red. Empty slots never
                                     ' match because of the empty-text test.
-                                    a(t) = "e"
-                                    a(t + g) = "e"
+                                    boxText(t) = "e"
+                                    boxText(t + g) = "e"
                                 End If
                             Next
                             r = r + 1
                         Next
                         For k3 = 0 To 8 Step 1
 
-                            If (a(k3) = "e") Then
-                                b(a1(k3)).BackColor = Color.FromArgb(255, 193, 28, 28)
+                            If (boxText(k3) = "e") Then
+                                cell(boxCell(k3)).BackColor = Color.FromArgb(255, 193, 28, 28)
                                 k2 = 1
                             End If
                         Next
                     Next
                 Next
-                f = 0
-                f1 = 0
+                filled = 0
+                unmarked = 0
                 For i = 0 To 80 Step 1
-                    If b(i).Text <> "" Then
-                        f = f + 1
+                    If cell(i).Text <> "" Then
+                        filled = filled + 1
                     End If
-                    If b(i).ForeColor <> Color.FromArgb(255, 193, 28, 28) Then
-                        f1 = f1 + 1
+                    If cell(i).ForeColor <> Color.FromArgb(255, 193, 28, 28) Then
+                        unmarked = unmarked + 1
                     End If
 
                 Next
@@ -165,7 +165,7 @@ Public Class Form1
         Else
             Panel1.Visible = True
             ' The pad opens 20 px right of and below the clicked cell's top-left corner.
-            Panel1.Location = New Point(b(p).Location.X + 20, b(p).Location.Y + 20)
+            Panel1.Location = New Point(cell(selected).Location.X + 20, cell(selected).Location.Y + 20)
 
         End If
     End Sub
@@ -177,52 +177,52 @@ Public Class Form1
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Panel1.Visible = False
         Else
-            p1 = Array.IndexOf(o2, sender)
+            pressed = Array.IndexOf(pad, sender)
             ' The pad text comes from Str, which puts a leading space before positive numbers.
             ' Clue text also comes from Str, so all digit comparisons work only while both keep
             ' that same form.
-            b(p).Text = o2(p1).Text
+            cell(selected).Text = pad(pressed).Text
             Panel1.Visible = False
 
 
-            If u1 = 1 Then
+            If level = 1 Then
                 For i = 0 To 80 Step 1
-                    If a4(i) = 1 Then
-                        b(i).BackColor = Color.FromArgb(100, 255, 255, 255)
+                    If whiteTint(i) = 1 Then
+                        cell(i).BackColor = Color.FromArgb(100, 255, 255, 255)
                     Else
-                        b(i).BackColor = Color.FromArgb(100, 255, 220, 120)
+                        cell(i).BackColor = Color.FromArgb(100, 255, 220, 120)
                     End If
                 Next
                 j = 0
                 r = 0
                 k2 = 0
-                k4 = 0
-                n = p \ 27
-                y = (p Mod 9) \ 3
+                repeats = 0
+                n = selected \ 27
+                y = (selected Mod 9) \ 3
                 j = 0
                 k3 = 0
                 For j = 0 To 8 Step 1
-                    a(j) = ""
+                    boxText(j) = ""
                 Next
                 For n = 0 To 8 Step 1
                     k = 0
                     For i = 0 To 7 Step 1
                         For j = 1 To 8 - k Step 1
-                            If (b(i + 9 * n).Text = b(i + 9 * n + j).Text And b(i + 9 * n).Text <> "") Then
-                                b(i + 9 * n).BackColor = Color.FromArgb(255, 193, 28, 28)
-                                b(i + 9 * n + j).BackColor = Color.FromArgb(255, 193, 28, 28)
-                                a2(1) = i + 9 * n + j
-                                a2(2) = i + 9 * n
+                            If (cell(i + 9 * n).Text = cell(i + 9 * n + j).Text And cell(i + 9 * n).Text <> "") Then
+                                cell(i + 9 * n).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                cell(i + 9 * n + j).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                rowPair(1) = i + 9 * n + j
+                                rowPair(2) = i + 9 * n
 
-                                k4 = 1
+                                repeats = 1
                                 k5 = 1
                             End If
-                            If (b(i * 9 + n).Text = b((i + j) * 9 + n).Text And b(i * 9 + n).Text <> "") Then
-                                b(i * 9 + n).BackColor = Color.FromArgb(255, 193, 28, 28)
-                                b((i + j) * 9 + n).BackColor = Color.FromArgb(255, 193, 28, 28)
-                                a3(1) = i * 9 + n
-                                a3(2) = (i + j) * 9 + n
-                                k4 = 1
+                            If (cell(i * 9 + n).Text = cell((i + j) * 9 + n).Text And cell(i * 9 + n).Text <> "") Then
+                                cell(i * 9 + n).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                cell((i + j) * 9 + n).BackColor = Color.FromArgb(255, 193, 28, 28)
+                                columnPair(1) = i * 9 + n
+                                columnPair(2) = (i + j) * 9 + n
+                                repeats = 1
                                 k3 = 1
                             End If
                         Next
@@ -239,48 +239,48 @@ Public Class Form1
                         For i = 0 To 2 Step 1
                             For l = 0 To 2 Step 1
 
-                                a(j) = b(27 * n + 9 * i + l + y).Text
-                                a1(j) = 27 * n + 9 * i + l + y
+                                boxText(j) = cell(27 * n + 9 * i + l + y).Text
+                                boxCell(j) = 27 * n + 9 * i + l + y
                                 j = j + 1
                             Next
                         Next
                         r = 0
                         For t = 0 To 7 Step 1
                             For g = 1 To 8 - r Step 1
-                                If (b(a1(t)).Text = b(a1(t + g)).Text And a(t) <> "") Then
-                                    a(t) = "e"
-                                    a(t + g) = "e"
+                                If (cell(boxCell(t)).Text = cell(boxCell(t + g)).Text And boxText(t) <> "") Then
+                                    boxText(t) = "e"
+                                    boxText(t + g) = "e"
                                 End If
                             Next
                             r = r + 1
                         Next
                         For k3 = 0 To 8 Step 1
 
-                            If (a(k3) = "e") Then
-                                b(a1(k3)).BackColor = Color.FromArgb(255, 193, 28, 28)
+                            If (boxText(k3) = "e") Then
+                                cell(boxCell(k3)).BackColor = Color.FromArgb(255, 193, 28, 28)
                                 k2 = 1
                             End If
                         Next
                     Next
                 Next
-                f = 0
-                f1 = 0
+                filled = 0
+                unmarked = 0
                 For i = 0 To 80 Step 1
-                    If b(i).Text <> "" Then
-                        f = f + 1
+                    If cell(i).Text <> "" Then
+                        filled = filled + 1
                     End If
-                    If b(i).BackColor <> Color.FromArgb(255, 193, 28, 28) Then
-                        f1 = f1 + 1
+                    If cell(i).BackColor <> Color.FromArgb(255, 193, 28, 28) Then
+                        unmarked = unmarked + 1
                     End If
 
                 Next
                 ' A win needs all 81 cells filled and none of them red. The counters are Byte, and
                 ' 81 fits.
-                If (f1 = 81 And f = 81) Then
+                If (unmarked = 81 And filled = 81) Then
                     MsgBox("Вы выиграли!!!! Поздравляем!", MsgBoxStyle.OkOnly, "Победа!")
                     For i = 0 To 80 Step 1
-                        b(i).Text = ""
-                        b(i).Visible = False
+                        cell(i).Text = ""
+                        cell(i).Visible = False
                     Next
                     Me.Close()
                     Form2.Show()
@@ -289,10 +289,10 @@ Public Class Form1
             End If
             ' Level two has no live highlighting. The check button appears only once every cell
             ' holds a digit.
-            If u1 = 2 Then
+            If level = 2 Then
                 k3 = 0
                 For i = 0 To 80 Step 1
-                    If b(i).Text <> "" Then
+                    If cell(i).Text <> "" Then
                         k3 = k3 + 1
                     End If
                 Next
@@ -329,18 +329,18 @@ Public Class Form1
         pole()
 
         For i = 0 To 80 Step 1
-            b(i).Text = ""
-            b(i).Enabled = True
+            cell(i).Text = ""
+            cell(i).Enabled = True
         Next
         For i = 0 To 80 Step 1
             ' Each of the 81 lines holds one cell in row order. A line read as 0 stays an empty
             ' editable cell, and any other value becomes a disabled black clue.
-            z = sr.ReadLine
-            If z <> 0 Then
+            digit = sr.ReadLine
+            If digit <> 0 Then
 
-                b(i).Text = Str(z)
-                b(i).ForeColor = Color.Black
-                b(i).Enabled = False
+                cell(i).Text = Str(digit)
+                cell(i).ForeColor = Color.Black
+                cell(i).Enabled = False
             End If
         Next
         sr.Close()
@@ -350,15 +350,15 @@ Public Class Form1
         ' Records the base tint now, before any red marking, so the click handlers can restore it
         ' later.
         For i = 0 To 80 Step 1
-            If b(i).BackColor = Color.FromArgb(100, 255, 255, 255) Then
-                a4(i) = 1
+            If cell(i).BackColor = Color.FromArgb(100, 255, 255, 255) Then
+                whiteTint(i) = 1
             End If
         Next
-        u1 = 1
+        level = 1
     End Sub
     ''' <summary>
-    ''' Reads each 3x3 box into a(), blanks the later copies of a repeated digit, and writes the box
-    ''' back. It also sets the alternating base tint of each box.
+    ''' Reads each 3x3 box into boxText(), blanks the later copies of a repeated digit, and writes
+    ''' the box back. It also sets the alternating base tint of each box.
     ''' </summary>
     Sub okraska()
         r = 0
@@ -367,20 +367,20 @@ Public Class Form1
                 j = 0
                 For i = 0 To 2 Step 1
                     For l = 0 To 2 Step 1
-                        a(j) = b(27 * n + 9 * i + l + y).Text
+                        boxText(j) = cell(27 * n + 9 * i + l + y).Text
                         ' These five boxes are the four corners and the centre, and they get the
                         ' orange tint. The other four get the white tint.
                         If (n = 0 And y = 0 Or n = 0 And y = 6 Or n = 1 And y = 3 Or n = 2 And y = 0 Or n = 2 And y = 6) Then
-                            b(27 * n + 9 * i + l + y).BackColor = Color.FromArgb(100, 255, 220, 120)
+                            cell(27 * n + 9 * i + l + y).BackColor = Color.FromArgb(100, 255, 220, 120)
                         Else
 
-                            b(27 * n + 9 * i + l + y).BackColor = Color.FromArgb(100, 255, 255, 255)
+                            cell(27 * n + 9 * i + l + y).BackColor = Color.FromArgb(100, 255, 255, 255)
                         End If
 
                         For t = 0 To 7 Step 1
                             For g = 1 To 8 - r Step 1
-                                If (a(t) = a(t + g) And a(t) <> "") Then
-                                    a(t + g) = ""
+                                If (boxText(t) = boxText(t + g) And boxText(t) <> "") Then
+                                    boxText(t + g) = ""
                                 End If
 
                             Next
@@ -389,7 +389,7 @@ Public Class Form1
                         r = 0
                         t = 0
                         r = 0
-                        b(27 * n + 9 * i + l + y).Text = a(j)
+                        cell(27 * n + 9 * i + l + y).Text = boxText(j)
                         j = j + 1
                     Next
                 Next
@@ -403,33 +403,33 @@ Public Class Form1
     Sub pole()
         For i = 0 To 80 Step 1
 
-            b(i) = New Button
+            cell(i) = New Button
 
-            b(i).Size = New Size(40, 40)
-            b(i).Font = New System.Drawing.Font("Tahoma", 14.0!, System.Drawing.FontStyle.Bold)
-            Me.Controls.Add(b(i))
-            b(i).BringToFront()
-            b(i).FlatStyle = FlatStyle.Flat
+            cell(i).Size = New Size(40, 40)
+            cell(i).Font = New System.Drawing.Font("Tahoma", 14.0!, System.Drawing.FontStyle.Bold)
+            Me.Controls.Add(cell(i))
+            cell(i).BringToFront()
+            cell(i).FlatStyle = FlatStyle.Flat
 
             ' The board starts at (140, 100) and uses a 40 px pitch, the same as the button size.
-            b(i).Location = New System.Drawing.Point((140 + 40 * (i Mod 9)), (100 + 40 * (i \ 9)))
-            AddHandler b(i).MouseDown, AddressOf Cell_MouseDown
+            cell(i).Location = New System.Drawing.Point((140 + 40 * (i Mod 9)), (100 + 40 * (i \ 9)))
+            AddHandler cell(i).MouseDown, AddressOf Cell_MouseDown
         Next
         For i = 0 To 8 Step 1
-            o2(i) = New Button
-            o2(i).Size = New Size(28, 28)
-            Panel1.Controls.Add(o2(i))
+            pad(i) = New Button
+            pad(i).Size = New Size(28, 28)
+            Panel1.Controls.Add(pad(i))
             Panel1.BringToFront()
-            o2(i).BringToFront()
-            o2(i).Text = Str(i + 1)
-            o2(i).Font = New System.Drawing.Font(" microsof sans serif", 8.0!, System.Drawing.FontStyle.Bold)
-            o2(i).FlatStyle = FlatStyle.Flat
-            o2(i).ForeColor = Color.White
+            pad(i).BringToFront()
+            pad(i).Text = Str(i + 1)
+            pad(i).Font = New System.Drawing.Font(" microsof sans serif", 8.0!, System.Drawing.FontStyle.Bold)
+            pad(i).FlatStyle = FlatStyle.Flat
+            pad(i).ForeColor = Color.White
 
             ' The pad is a 3x3 grid with a 28 px pitch inside the 88 px panel, giving offsets 1,
             ' 29 and 57.
-            o2(i).Location = New System.Drawing.Point((1 + 28 * (i Mod 3)), (1 + 28 * (i \ 3)))
-            AddHandler o2(i).MouseDown, AddressOf Pad_MouseDown
+            pad(i).Location = New System.Drawing.Point((1 + 28 * (i Mod 3)), (1 + 28 * (i \ 3)))
+            AddHandler pad(i).MouseDown, AddressOf Pad_MouseDown
         Next
     End Sub
     ''' <summary>
@@ -448,7 +448,7 @@ Public Class Form1
 
             ' 81 draws of a random cell and a random digit from 1 to 9. Later draws can overwrite
             ' earlier ones.
-            b(Int(Rnd() * 81)).Text = Str(Int(Rnd() * 9 + 1))
+            cell(Int(Rnd() * 81)).Text = Str(Int(Rnd() * 9 + 1))
 
         Next
         For n = 0 To 8 Step 1
@@ -458,12 +458,12 @@ Public Class Form1
 
                 For j = 1 To 8 - k Step 1
 
-                    If (b(i + 9 * n).Text = b(i + 9 * n + j).Text) Then
-                        b(i + 9 * n + j).Text = ""
+                    If (cell(i + 9 * n).Text = cell(i + 9 * n + j).Text) Then
+                        cell(i + 9 * n + j).Text = ""
                     End If
 
-                    If (b(i * 9 + n).Text = b((i + j) * 9 + n).Text) Then
-                        b((i + j) * 9 + n).Text = ""
+                    If (cell(i * 9 + n).Text = cell((i + j) * 9 + n).Text) Then
+                        cell((i + j) * 9 + n).Text = ""
                     End If
                 Next
                 k = k + 1
@@ -475,17 +475,17 @@ Public Class Form1
                 j = 0
                 For i = 0 To 2 Step 1
                     For l = 0 To 2 Step 1
-                        a(j) = b(27 * n + 9 * i + l + y).Text
+                        boxText(j) = cell(27 * n + 9 * i + l + y).Text
                         If (n = 0 And y = 0 Or n = 0 And y = 6 Or n = 1 And y = 3 Or n = 2 And y = 0 Or n = 2 And y = 6) Then
-                            b(27 * n + 9 * i + l + y).BackColor = Color.FromArgb(100, 255, 220, 120)
+                            cell(27 * n + 9 * i + l + y).BackColor = Color.FromArgb(100, 255, 220, 120)
                         Else
-                            b(27 * n + 9 * i + l + y).BackColor = Color.FromArgb(100, 255, 255, 255)
+                            cell(27 * n + 9 * i + l + y).BackColor = Color.FromArgb(100, 255, 255, 255)
                         End If
 
                         For t = 0 To 7 Step 1
                             For g = 1 To 8 - r Step 1
-                                If (a(t) = a(t + g) And a(t) <> "") Then
-                                    a(t + g) = ""
+                                If (boxText(t) = boxText(t + g) And boxText(t) <> "") Then
+                                    boxText(t + g) = ""
                                 End If
 
                             Next
@@ -495,13 +495,13 @@ Public Class Form1
                         k5 = 0
                         t = 0
                         r = 0
-                        b(27 * n + 9 * i + l + y).Text = a(j)
+                        cell(27 * n + 9 * i + l + y).Text = boxText(j)
                         j = j + 1
                     Next
                 Next
                 r = 0
                 For t = 0 To 8 Step 1
-                    If (a(t) <> "") Then
+                    If (boxText(t) <> "") Then
                         k5 = k5 + 1
                     End If
                 Next
@@ -510,8 +510,8 @@ Public Class Form1
                 ' three remaining in reading order survive.
                 If (k5 > 3) Then
                     Do While k5 > 3
-                        If (a(t) <> "") Then
-                            a(t) = ""
+                        If (boxText(t) <> "") Then
+                            boxText(t) = ""
                             k5 = k5 - 1
                         End If
                         t = t + 1
@@ -523,7 +523,7 @@ Public Class Form1
 
                 For i = 0 To 2 Step 1
                     For l = 0 To 2 Step 1
-                        b(27 * n + 9 * i + l + y).Text = a(k5)
+                        cell(27 * n + 9 * i + l + y).Text = boxText(k5)
                         k5 = k5 + 1
                     Next
                 Next
@@ -532,31 +532,31 @@ Public Class Form1
         Next
         ' Whatever survives becomes a fixed clue.
         For i = 0 To 80 Step 1
-            If b(i).Text <> "" Then
-                b(i).Enabled = False
+            If cell(i).Text <> "" Then
+                cell(i).Enabled = False
 
-                b(i).ForeColor = Color.Black
+                cell(i).ForeColor = Color.Black
 
             End If
         Next
 
-        u1 = 2
+        level = 2
     End Sub
     ''' <summary>
-    ''' Level two check. k4 counts every equal pair in rows, columns and boxes. Empty cells would
-    ''' count in rows and columns, but this button is shown only when the board is full.
+    ''' Level two check. repeats counts every equal pair in rows, columns and boxes. Empty cells
+    ''' would count in rows and columns, but this button is shown only when the board is full.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        k4 = 0
+        repeats = 0
         For n = 0 To 8 Step 1
             k = 0
             For i = 0 To 7 Step 1
                 For j = 1 To 8 - k Step 1
-                    If (b(i + 9 * n).Text = b(i + 9 * n + j).Text) Then
-                        k4 = k4 + 1
+                    If (cell(i + 9 * n).Text = cell(i + 9 * n + j).Text) Then
+                        repeats = repeats + 1
                     End If
-                    If (b(i * 9 + n).Text = b((i + j) * 9 + n).Text) Then
-                        k4 = k4 + 1
+                    If (cell(i * 9 + n).Text = cell((i + j) * 9 + n).Text) Then
+                        repeats = repeats + 1
                     End If
                 Next
                 k = k + 1
@@ -568,14 +568,14 @@ Public Class Form1
                 j = 0
                 For i = 0 To 2 Step 1
                     For l = 0 To 2 Step 1
-                        a(j) = b(27 * n + 9 * i + l + y).Text
+                        boxText(j) = cell(27 * n + 9 * i + l + y).Text
                         j = j + 1
                     Next
                 Next
                 For t = 0 To 7 Step 1
                     For g = 1 To 8 - r Step 1
-                        If (a(t) = a(t + g) And a(t) <> "") Then
-                            k4 = k4 + 1
+                        If (boxText(t) = boxText(t + g) And boxText(t) <> "") Then
+                            repeats = repeats + 1
                         End If
 
                     Next
@@ -588,15 +588,15 @@ Public Class Form1
 
 
         ' No repeated pair anywhere means the board is a valid solution.
-        If k4 = 0 Then
+        If repeats = 0 Then
             MsgBox("Ура Вы выиграли!!! Поздравляем!!!", MsgBoxStyle.OkOnly, "Победа!")
             For i = 0 To 80 Step 1
-                b(i).Visible = False
+                cell(i).Visible = False
             Next
             Me.Close()
             Form2.Show()
         Else
-            MsgBox("К сожалению вы допустили ошибку! Количество совпадений: " + Str(k4), MsgBoxStyle.OkOnly, "Судоку")
+            MsgBox("К сожалению вы допустили ошибку! Количество совпадений: " + Str(repeats), MsgBoxStyle.OkOnly, "Судоку")
         End If
     End Sub
     ''' <summary>
@@ -606,14 +606,14 @@ Public Class Form1
     Private Sub ТестToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ТестToolStripMenuItem.Click
         sr = System.IO.File.OpenText("v1.txt")
         For i = 0 To 80 Step 1
-            b(i).Text = ""
-            b(i).Enabled = True
+            cell(i).Text = ""
+            cell(i).Enabled = True
         Next
         For i = 0 To 80 Step 1
-            z = sr.ReadLine
-            If z <> 0 Then
-                b(i).Text = Str(z)
-                b(i).Enabled = False
+            digit = sr.ReadLine
+            If digit <> 0 Then
+                cell(i).Text = Str(digit)
+                cell(i).Enabled = False
             End If
         Next
         sr.Close()

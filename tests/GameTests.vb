@@ -25,7 +25,7 @@ Public Class GameTests
     End Function
 
     Private Function Cell(i As Integer) As Button
-        Return Field("b")(i)
+        Return Field("cell")(i)
     End Function
 
     Private Shared Sub Raise(target As Control, handler As String, args As EventArgs)
@@ -38,7 +38,7 @@ Public Class GameTests
 
     Private Sub Put(i As Integer, digit As Integer)
         Press(Cell(i), MouseButtons.Left)
-        Press(Field("o2")(digit - 1), MouseButtons.Left)
+        Press(Field("pad")(digit - 1), MouseButtons.Left)
     End Sub
 
     Private Shared Function Box(i As Integer) As Integer
@@ -123,10 +123,10 @@ Public Class GameTests
         Press(Cell(i), MouseButtons.Left)
         Assert.True(game.Panel1.Visible)
         Assert.Equal(Cell(i).Location + New Size(20, 20), game.Panel1.Location)
-        Press(Field("o2")(4), MouseButtons.Left)
+        Press(Field("pad")(4), MouseButtons.Left)
         Assert.Equal(" 5", Cell(i).Text)
         Assert.False(game.Panel1.Visible)
-        For Each close As Action In {Sub() Press(Field("o2")(0), MouseButtons.Right),
+        For Each close As Action In {Sub() Press(Field("pad")(0), MouseButtons.Right),
                                      Sub() Raise(game, "OnClick", EventArgs.Empty),
                                      Sub() Raise(game.PictureBox3, "OnClick", EventArgs.Empty)}
             Press(Cell(i), MouseButtons.Left)
